@@ -14,35 +14,38 @@ Public Class Form1
         If Label3.Text = "64 bit" Then
             Application.DoEvents()
             Dim P1 As System.Diagnostics.Process
-            P1 = Process.Start("ssdcleanupx64.exe", "-q")
+            P1 = New Process With {.StartInfo = New ProcessStartInfo("ssdcleanupx64.exe", "-q")}
             With P1
                 .StartInfo.CreateNoWindow = True
                 .StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             End With
+            P1.Start()
             ' The old driver must be fully removed before the older version is installed.
             P1.WaitForExit()
             P1.Close()
         Else
             Application.DoEvents()
             Dim P1 As System.Diagnostics.Process
-            P1 = Process.Start("ssdcleanup.exe", "-q")
+            P1 = New Process With {.StartInfo = New ProcessStartInfo("ssdcleanup.exe", "-q")}
             With P1
                 .StartInfo.CreateNoWindow = True
                 .StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             End With
+            P1.Start()
             P1.WaitForExit()
             P1.Close()
         End If
 
-        Application.DoEvents()
         Me.Label5.Text = "Opnieuw installeren stuurprogramma Sentinel 7.5.0"
+        Application.DoEvents()
 
         Dim P2 As System.Diagnostics.Process
-        P2 = Process.Start("SentinelProtectionInstaller7.5.0.exe", "/S /v/qn")
+        P2 = New Process With {.StartInfo = New ProcessStartInfo("SentinelProtectionInstaller7.5.0.exe", "/S /v/qn")}
         With P2
             .StartInfo.CreateNoWindow = True
             .StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         End With
+        P2.Start()
         P2.WaitForExit()
         P2.Close()
 
