@@ -53,9 +53,8 @@ Public Class Form1
         Me.TopMost = False
         ' MsgBox blocks until OK, so the restart only follows the user's confirmation.
         MsgBox("De computer moet nu opnieuw starten om de installatie te voltooien, sluit alle openstaande programma's en druk op OK om te herstarten. Hierna is de installatie klaar en kunt u Easy-work weer gebruiken..")
-        Dim P3 As System.Diagnostics.Process
         ' Restart with zero seconds delay.
-        P3 = Process.Start("shutdown", "-r -t 00")
+        Process.Start("shutdown", "-r -t 00")
         Me.Close()
 
     End Sub
